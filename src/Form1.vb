@@ -79,6 +79,7 @@ Public Class Form1
         ans_time_remaining.Text = "0"
         ans_total_keypressd.Text = "0"
         ans_delete_pressed.Text = "0"
+        ans_net_pressed.Text = "0"
         word1 = 0
         word2 = 0
         word3 = 0
@@ -89,7 +90,7 @@ Public Class Form1
     Private Sub rich_txtbox_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles rich_txtbox.KeyDown
         If Net_key_pressed Then
             ' While deletion is locked, Delete and Backspace are swallowed and not counted as
-            ' deletions. The net total is not refreshed in this branch.
+            ' deletions.
             If e.KeyCode = Keys.Delete Or e.KeyCode = Keys.Back Then
                 e.Handled = True
             Else
@@ -112,10 +113,10 @@ Public Class Form1
                     ans_total_keypressd.Text = word1
                 End If
             End If
-            ' Net = keystrokes minus deletions, the same value used for the speed figures.
-            ans_net_pressed.Text = word1 - word2
 
         End If
+        ' Net = keystrokes minus deletions, the same value used for the speed figures.
+        ans_net_pressed.Text = word1 - word2
         If e.KeyCode = Keys.Space Then
             word4 = word4 + 1
         End If
@@ -214,7 +215,7 @@ Public Class Form1
 
                 MsgBox("Your Free 5 minute Trial period just started, or You can also activate Your license by clicking on Activate your license.", vbOKOnly, title:=Class1.CON_PROG_TITLE_NAME + ": (Trail Mode).")
                 expired = False
-                Dim fdg = My.Forms.Activate.ShowDialog()
+                Dim fdg = My.Forms.LicenceForm.ShowDialog()
             End If
 
             Dim mb As DialogResult = MessageBox.Show(msg, title, MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -296,7 +297,7 @@ Public Class Form1
         ' states launch the activation target instead.
         If CON_LICENCE_EXPIRE_BY_DATE <> "No" Then
             If CON_LICENCE_EXPIRE_BY_DATE <> "Registered" Then
-                My.Forms.Activate.ShowDialog()
+                My.Forms.LicenceForm.ShowDialog()
             Else
                 Process.Start("ACTIVATION_TARGET")
             End If

@@ -28,6 +28,9 @@ Public Class LicenceForm
                 Dim strWriter As IO.StreamWriter = IO.File.CreateText(LicenseFilePath)
                 strWriter.WriteLine(strActivateKey)
                 strWriter.Close()
+                ' Records the current time in LicenceDate.dat, which Form1's licence check needs
+                ' before it reads the key.
+                ClockManipulationDetector.DetectClockManipulation()
                 Dim msgResult As MsgBoxResult = MsgBox("Software Has been Activated", MsgBoxStyle.Information, AssemblyTitle)
                 txtActivationKey.ReadOnly = True
                 BtnActivateNow.Enabled = False

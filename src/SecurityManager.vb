@@ -157,6 +157,8 @@ Public Class SecurityManager
                                 CInt(currmonth), _
                                 CInt(currDay), _
                                 23, 59, 59)
+        ' Unless a dated licence line says otherwise, the licence runs to the end of today.
+        currYear = StringLib.LetterM20 & currYear
 
         Dim filepath As String = Application.StartupPath & StringLib.Configurationfile
         Dim sr As StreamReader = New StreamReader(filepath)
