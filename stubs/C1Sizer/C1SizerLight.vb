@@ -21,10 +21,10 @@ Namespace C1.Win.C1Sizer
         End Sub
 
         Public Sub SetAutoResize(ByVal control As Control, ByVal value As Boolean)
-            If value And Not autoResized.Contains(control) Then
+            If value AndAlso Not autoResized.Contains(control) Then
                 autoResized.Add(control)
                 AddHandler control.Resize, AddressOf Control_Resize
-            ElseIf Not value And autoResized.Remove(control) Then
+            ElseIf Not value AndAlso autoResized.Remove(control) Then
                 RemoveHandler control.Resize, AddressOf Control_Resize
                 designSizes.Remove(control)
             End If
