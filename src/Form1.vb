@@ -92,7 +92,7 @@ Public Class Form1
             ' While deletion is locked, Delete and Backspace are swallowed and not counted as
             ' deletions.
             If e.KeyCode = Keys.Delete Or e.KeyCode = Keys.Back Then
-                e.Handled = True
+                e.SuppressKeyPress = True
             Else
                 ' Shift alone is not counted, so a capital letter adds one keystroke, not two.
                 If e.KeyCode <> Keys.ShiftKey Then

@@ -87,9 +87,10 @@ Public Class MainWindowTests
     Public Sub TypingCountsKeysDeletionsAndNetKeys()
         main.btn_start.PerformClick()
         For Each key In {Keys.ShiftKey, Keys.A, Keys.B, Keys.Space, Keys.Back, Keys.Delete}
-            Assert.False(Press(main, key))
+            Press(main, key)
         Next
 
+        Assert.Equal("AB", main.rich_txtbox.Text)
         Assert.Equal({"3", "2", "1"}, {main.ans_total_keypressd.Text, main.ans_delete_pressed.Text, main.ans_net_pressed.Text})
     End Sub
 
@@ -97,18 +98,21 @@ Public Class MainWindowTests
     Public Sub LockDeletionSwallowsDeleteAndBackspaceUntilUnlocked()
         main.btn_start.PerformClick()
         Press(main, Keys.A)
+        Press(main, Keys.B)
 
         main.btn_lock_deletion.PerformClick()
+        ' Between the two letters, where both Backspace and Delete would take one away.
+        main.rich_txtbox.SelectionStart = 1
         Assert.Equal("Unlock Deletion", main.btn_lock_deletion.Text)
         Assert.True(Press(main, Keys.Back))
         Assert.True(Press(main, Keys.Delete))
-        Assert.False(Press(main, Keys.B))
-        Assert.Equal({"2", "0", "2"}, {main.ans_total_keypressd.Text, main.ans_delete_pressed.Text, main.ans_net_pressed.Text})
+        Assert.False(Press(main, Keys.C))
+        Assert.Equal({"ACB", "3", "0", "3"}, {main.rich_txtbox.Text, main.ans_total_keypressd.Text, main.ans_delete_pressed.Text, main.ans_net_pressed.Text})
 
         main.btn_lock_deletion.PerformClick()
         Assert.Equal("Lock Deletion", main.btn_lock_deletion.Text)
         Assert.False(Press(main, Keys.Back))
-        Assert.Equal({"2", "1", "1"}, {main.ans_total_keypressd.Text, main.ans_delete_pressed.Text, main.ans_net_pressed.Text})
+        Assert.Equal({"AB", "3", "1", "2"}, {main.rich_txtbox.Text, main.ans_total_keypressd.Text, main.ans_delete_pressed.Text, main.ans_net_pressed.Text})
     End Sub
 
     <Fact>

@@ -34,11 +34,14 @@ Module UI
         Return main
     End Function
 
-    ' Presses a key in the typing box; returns whether the program swallowed it.
+    ' Presses a key in the typing box as the keyboard does: the key goes down, then a letter, Space
+    ' or Backspace comes as the character that it types. Returns whether the box's text stayed.
     Function Press(ByVal main As Form1, ByVal key As Keys) As Boolean
-        Dim e As New KeyEventArgs(key)
-        GetType(Control).GetMethod("OnKeyDown", Hidden).Invoke(main.rich_txtbox, {e})
-        Return e.Handled
+        Dim box = main.rich_txtbox, before = box.Text
+        Dim send = Sub(msg As Integer) box.GetType().GetMethod("WndProc", Hidden).Invoke(box, {Message.Create(box.Handle, msg, New IntPtr(key), IntPtr.Zero)})
+        send(&H100) ' WM_KEYDOWN
+        If key = Keys.Back OrElse key = Keys.Space OrElse key >= Keys.A AndAlso key <= Keys.Z Then send(&H102) ' WM_CHAR
+        Return box.Text = before
     End Function
 
     ' Runs action and answers each dialog that it opens: a message box with its first button, a
