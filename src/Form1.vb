@@ -27,9 +27,9 @@ Public Class Form1
             Panel1.Visible = True
             Panel1.Location = New Point(11, 118)
             Panel1.Size = New Size(1185, 312)
-            ' Image.FromStream needs the stream to stay open for as long as the image is used, so
-            ' mstream is not closed here.
-            PictureBox1.Image = Image.FromStream(mstream)
+            ' The JPEG read back from the stream is 24-bit, which Mono's PictureBox doesn't paint, so
+            ' the picture box gets a 32-bit copy of it.
+            PictureBox1.Image = New Bitmap(Image.FromStream(mstream))
             
         End If
 

@@ -40,15 +40,24 @@ Public Class MainWindowTests
     <Fact>
     Public Sub AddImageShowsThePictureOverTheReferenceBox()
         Dim file = IO.Path.GetTempFileName() & ".png"
-        Using picture As New Bitmap(40, 30)
+        Using picture As New Bitmap(40, 30), paint = Graphics.FromImage(picture)
+            paint.Clear(Color.Blue)
             picture.Save(file, Imaging.ImageFormat.Png)
         End Using
 
+        ' The window is wider than Xvfb's screen: its left edge is put on the screen.
+        main.Location = Point.Empty
         Answering(AddressOf main.btn_add_image.PerformClick, file)
+        Wait(1)
 
         Assert.True(main.Panel1.Visible)
         Assert.Equal(New Rectangle(11, 118, 1185, 312), main.Panel1.Bounds)
         Assert.Equal(New Size(40, 30), main.PictureBox1.Image.Size)
+        ' What the screen shows in the middle of the picture.
+        Using shown As New Bitmap(1, 1), look = Graphics.FromImage(shown)
+            look.CopyFromScreen(main.PictureBox1.PointToScreen(New Point(20, 15)), Point.Empty, shown.Size)
+            Assert.True(shown.GetPixel(0, 0).B > 200 AndAlso shown.GetPixel(0, 0).R < 50, shown.GetPixel(0, 0).ToString())
+        End Using
     End Sub
 
     <Fact>
