@@ -56,7 +56,8 @@ Public Class MainWindowTests
         ' What the screen shows in the middle of the picture.
         Using shown As New Bitmap(1, 1), look = Graphics.FromImage(shown)
             look.CopyFromScreen(main.PictureBox1.PointToScreen(New Point(20, 15)), Point.Empty, shown.Size)
-            Assert.True(shown.GetPixel(0, 0).B > 200 AndAlso shown.GetPixel(0, 0).R < 50, shown.GetPixel(0, 0).ToString())
+            Dim pixel = shown.GetPixel(0, 0)
+            Assert.True(pixel.B > 200 AndAlso pixel.R < 50, pixel.ToString())
         End Using
     End Sub
 
