@@ -22,6 +22,8 @@ Public Class Form1
             Dim Bitmap As New Bitmap(ofd.FileName)
             Dim mstream As New System.IO.MemoryStream()
             Bitmap.Save(mstream, System.Drawing.Imaging.ImageFormat.Jpeg)
+            ' Disposing the bitmap releases the image file.
+            Bitmap.Dispose()
             ' The panel is moved and sized to match the reference text box, so the picture covers
             ' the same area.
             Panel1.Visible = True
@@ -29,7 +31,9 @@ Public Class Form1
             Panel1.Size = New Size(1185, 312)
             ' The JPEG read back from the stream is 24-bit, which Mono's PictureBox doesn't paint, so
             ' the picture box gets a 32-bit copy of it.
-            PictureBox1.Image = New Bitmap(Image.FromStream(mstream))
+            Dim jpeg As Image = Image.FromStream(mstream)
+            PictureBox1.Image = New Bitmap(jpeg)
+            jpeg.Dispose()
             
         End If
 
@@ -52,6 +56,7 @@ Public Class Form1
             ' Hide the image panel so the loaded text is not covered.
             Panel1.Visible = False
             RichTextBox1.Text = sr.ReadToEnd()
+            sr.Close()
             RichTextBox1.Location = New Point(11, 118)
             RichTextBox1.Size = New Size(1185, 312)
 
