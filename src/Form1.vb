@@ -1,10 +1,10 @@
 Public Class Form1
    
-    Dim word1, word2, word3, word4, word5 As Integer
+    Dim total_keypressed, delete_pressed, word3, word4, word5 As Integer
     Private timer As New Stopwatch()
     Private duration As TimeSpan = Nothing
     Dim timeleft As Integer
-    Dim Net_key_pressed As Boolean = False
+    Dim deletion_locked As Boolean = False
     Dim isPaused As Integer = 0
     Private Sub Form1_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         BackgroundWorker1.RunWorkerAsync()
@@ -65,10 +65,10 @@ Public Class Form1
 
     Private Sub btn_lock_deletion_Click(sender As System.Object, e As System.EventArgs) Handles btn_lock_deletion.Click
         If btn_lock_deletion.Text = "Lock Deletion" Then
-            Net_key_pressed = True
+            deletion_locked = True
             btn_lock_deletion.Text = "Unlock Deletion"
         Else
-            Net_key_pressed = False
+            deletion_locked = False
             btn_lock_deletion.Text = "Lock Deletion"
         End If
         ' Return focus to the typing box so the next keystroke is counted.
@@ -85,15 +85,15 @@ Public Class Form1
         ans_total_keypressd.Text = "0"
         ans_delete_pressed.Text = "0"
         ans_net_pressed.Text = "0"
-        word1 = 0
-        word2 = 0
+        total_keypressed = 0
+        delete_pressed = 0
         word3 = 0
         word4 = 0
         word5 = 0
 
     End Sub
     Private Sub rich_txtbox_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles rich_txtbox.KeyDown
-        If Net_key_pressed Then
+        If deletion_locked Then
             ' While deletion is locked, Delete and Backspace are swallowed and not counted as
             ' deletions.
             If e.KeyCode = Keys.Delete Or e.KeyCode = Keys.Back Then
@@ -102,26 +102,26 @@ Public Class Form1
                 ' Shift alone is not counted, so a capital letter adds one keystroke, not two.
                 If e.KeyCode <> Keys.ShiftKey Then
 
-                    word1 = word1 + 1
-                    ans_total_keypressd.Text = word1
+                    total_keypressed = total_keypressed + 1
+                    ans_total_keypressd.Text = total_keypressed
                 End If
             End If
 
 
         Else
             If e.KeyCode = Keys.Delete Or e.KeyCode = Keys.Back Then
-                word2 = word2 + 1
-                ans_delete_pressed.Text = word2
+                delete_pressed = delete_pressed + 1
+                ans_delete_pressed.Text = delete_pressed
             Else
                 If e.KeyCode <> Keys.ShiftKey Then
-                    word1 = word1 + 1
-                    ans_total_keypressd.Text = word1
+                    total_keypressed = total_keypressed + 1
+                    ans_total_keypressd.Text = total_keypressed
                 End If
             End If
 
         End If
         ' Net = keystrokes minus deletions, the same value used for the speed figures.
-        ans_net_pressed.Text = word1 - word2
+        ans_net_pressed.Text = total_keypressed - delete_pressed
         If e.KeyCode = Keys.Space Then
             word4 = word4 + 1
         End If
@@ -154,9 +154,9 @@ Public Class Form1
         ' Net keystrokes per minute. For example, 300 keys and 20 deletions over 2 minutes gives
         ' (300 - 20) / 2 = 140. If no time has elapsed, the Double division gives Infinity or NaN
         ' instead of throwing.
-        lbl_cpm.Text = ((word1 - word2) / timer.Elapsed.TotalMinutes)
+        lbl_cpm.Text = ((total_keypressed - delete_pressed) / timer.Elapsed.TotalMinutes)
         ' Five characters count as one word, so the example above gives 280 / (2 * 5) = 28.
-        lbl_wpm.Text = ((word1 - word2) / (timer.Elapsed.TotalMinutes * 5))
+        lbl_wpm.Text = ((total_keypressed - delete_pressed) / (timer.Elapsed.TotalMinutes * 5))
         Dim j As Integer = 0
         For Each ch In rich_txtbox.Text
 
@@ -201,8 +201,8 @@ Public Class Form1
             grpbox_text_entry.Enabled = False
 
             ' Same formulas as End Test. Elapsed is read after Stop, so it is the final value.
-            lbl_cpm.Text = ((word1 - word2) / timer.Elapsed.TotalMinutes)
-            lbl_wpm.Text = ((word1 - word2) / (timer.Elapsed.TotalMinutes * 5))
+            lbl_cpm.Text = ((total_keypressed - delete_pressed) / timer.Elapsed.TotalMinutes)
+            lbl_wpm.Text = ((total_keypressed - delete_pressed) / (timer.Elapsed.TotalMinutes * 5))
             Dim j As Integer = 0
             For Each ch In rich_txtbox.Text
 
