@@ -188,7 +188,6 @@ Public Class Form1
         If Not timer.IsRunning Then
             Return
         End If
-        Dim elapsed As TimeSpan = timer.Elapsed
         Dim remaining As TimeSpan = duration - timer.Elapsed
         ' Shown as zero-padded hh:mm:ss, for example 00:01:05.
         ans_time_remaining.Text = remaining.Hours.ToString().PadLeft(2, "0"c) + ":" + remaining.Minutes.ToString().PadLeft(2, "0"c) + ":" + remaining.Seconds.ToString().PadLeft(2, "0"c)
@@ -240,7 +239,7 @@ Public Class Form1
         timer.Start()
     End Sub
     Private Sub btn_start_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btn_start.Click
-        ' In the shown code, LicenceTimer sets expired to True only for the "Registered" state.
+        ' LicenceTimer sets expired to True only for the "Registered" state.
         ' Every other state forces a fixed 2-minute limit that cannot be edited.
         If expired Then
             txt_time_limit.ReadOnly = False
@@ -263,8 +262,7 @@ Public Class Form1
 
         Timer1.Start()
         restart()
-        Dim fragment = duration
-        ans_total_time.Text = fragment.Hours.ToString().PadLeft(2, "0"c) + ":" + fragment.Minutes.ToString().PadLeft(2, "0"c) + ":" + fragment.Seconds.ToString().PadLeft(2, "0"c)
+        ans_total_time.Text = duration.Hours.ToString().PadLeft(2, "0"c) + ":" + duration.Minutes.ToString().PadLeft(2, "0"c) + ":" + duration.Seconds.ToString().PadLeft(2, "0"c)
         btn_start.Enabled = False
 
         rich_txtbox.Focus()

@@ -52,7 +52,7 @@ Public Class LicenceForm
     End Sub
 
     Private Sub btn_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
-        Dim p As Process = Process.Start("http://www.typing-software.example")
+        Process.Start("http://www.typing-software.example")
     End Sub
 
     Private Sub BtnActivationFile_Click(sender As Object, e As EventArgs) Handles BtnActivationFile.Click
@@ -98,6 +98,6 @@ Public Class LicenceForm
     End Sub
 
     Private Sub BtnActivationKeyLink_Click(sender As Object, e As System.EventArgs) Handles Button1.Click
-        Dim p As Process = Process.Start("http://www.typing-software.example")
+        Process.Start("http://www.typing-software.example")
     End Sub
 End Class
