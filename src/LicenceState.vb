@@ -1,4 +1,4 @@
-Module Module1
+Module LicenceState
     ' The licence state that Form1's background check writes and LicenceTimer reads. "No" means
     ' the check is still running.
     Public CON_LICENCE_EXPIRE_BY_DATE As String = "No"
